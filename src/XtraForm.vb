@@ -4,8 +4,8 @@ Imports DevExpress.XtraEditors
 
 Public Class XtraForm
 
-    Dim Service As New localhost.AcenService
-    Dim Result As localhost.Result
+    Dim Service As New net.calmezo.activation.AcenService
+    Dim Result As net.calmezo.activation.Result
     Dim ProgramID As String
     Dim ProgramDescription As String
     Dim Note As String
