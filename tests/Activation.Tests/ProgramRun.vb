@@ -5,12 +5,16 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Runs the program as its own Sub Main does, on a UI thread of its own, in a working folder made
-''' for the test. Every tick, an open message box has its text recorded and is confirmed; otherwise
-''' the next step, if one is left, is done on the program's main form.
+''' for the test. Every tick, a message box that has just opened has its text recorded and
+''' OnMessage called, and is confirmed on the next tick; with none open, the next step, if one is
+''' left, is done on the program's main form.
 ''' </summary>
 Friend Class ProgramRun
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Public ReadOnly Messages As New List(Of String)
+    Public UnlockEnabledAfterPress As Boolean
+    Public OnMessage As Action = Sub()
+                                 End Sub
 
     Public Sub New()
         Directory.CreateDirectory(Folder)
@@ -27,35 +31,63 @@ Friend Class ProgramRun
     ''' <summary>True when the program has ended by itself within the time given.</summary>
     Public Function Run(ParamArray steps() As Action(Of Form)) As Boolean
         Dim pending As New Queue(Of Action(Of Form))(steps)
+        Dim shown As Form = Nothing, failure As Exception = Nothing
         Dim ui As New Thread(
             Sub()
                 Dim ticker As New System.Windows.Forms.Timer With {.Interval = 300}
                 AddHandler ticker.Tick,
                     Sub()
-                        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        ' Mono keeps closed forms of earlier runs in OpenForms: only the visible ones count.
+                        Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(form) form.Visible).ToList()
+                        For Each form In open
                             Dim text = form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                            If text IsNot Nothing Then
-                                Messages.Add(CStr(text.GetValue(form)))
+                            If text Is Nothing Then Continue For
+                            If form Is shown Then
                                 form.DialogResult = DialogResult.OK
-                                Return
+                            Else
+                                shown = form
+                                Messages.Add(CStr(text.GetValue(form)))
+                                OnMessage()
                             End If
+                            Return
                         Next
-                        Dim main = Application.OpenForms.OfType(Of XtraForm)().FirstOrDefault()
+                        Dim main = open.OfType(Of XtraForm)().FirstOrDefault()
                         If main IsNot Nothing AndAlso pending.Count > 0 Then main.BeginInvoke(pending.Dequeue(), main)
                     End Sub
                 ticker.Start()
                 Environment.CurrentDirectory = Folder
-                GetType(XtraForm).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}})
+                Try
+                    GetType(XtraForm).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}})
+                Catch ex As TargetInvocationException
+                    failure = ex.InnerException
+                End Try
                 ticker.Dispose()
             End Sub)
         ui.IsBackground = True
         ui.SetApartmentState(ApartmentState.STA)
         ui.Start()
-        Return ui.Join(30000)
+        Dim ended = ui.Join(30000)
+        If failure IsNot Nothing Then Throw failure
+        Return ended
     End Function
 
     ''' <summary>The control of the form that the designer names so.</summary>
     Public Shared Function Field(form As Form, name As String) As Control
         Return form.Controls(name)
     End Function
+
+    ''' <summary>A step that types a serial number and an email address.</summary>
+    Public Shared Function Typing(serialNumber As String, email As String) As Action(Of Form)
+        Return Sub(form)
+                   Field(form, "SerialNumberTxt").Text = serialNumber
+                   Field(form, "Emailtxt").Text = email
+               End Sub
+    End Function
+
+    ''' <summary>A step that presses Unlock, then reads whether it is still enabled.</summary>
+    Public Sub Unlock(form As Form)
+        Dim button = CType(Field(form, "UnlockButton"), Button)
+        button.PerformClick()
+        UnlockEnabledAfterPress = button.Enabled
+    End Sub
 End Class

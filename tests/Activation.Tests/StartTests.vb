@@ -38,10 +38,7 @@ Public Class StartTests
         Dim program As New ProgramRun()
         program.WriteFile("PreActivation.ini", "SITE-1", "MID-2", "7", "Program", "/bin/true")
         Dim enabled As New List(Of Boolean)
-        Assert.IsTrue(program.Run(Sub(form)
-                                      ProgramRun.Field(form, "SerialNumberTxt").Text = "SN-3"
-                                      ProgramRun.Field(form, "Emailtxt").Text = "user.example.com"
-                                  End Sub,
+        Assert.IsTrue(program.Run(ProgramRun.Typing("SN-3", "user.example.com"),
                                   Sub(form)
                                       enabled.Add(ProgramRun.Field(form, "UnlockButton").Enabled)
                                       ProgramRun.Field(form, "Emailtxt").Text = "user@example.com"
@@ -51,6 +48,14 @@ Public Class StartTests
                                       form.Close()
                                   End Sub))
         Assert.AreEqual({False, True}, enabled)
+    End Sub
+
+    <Test>
+    Public Sub UnlockWithoutTheServiceAsksForAConnectionAndExits()
+        Dim program As New ProgramRun()
+        program.WriteFile("PreActivation.ini", "SITE-1", "MID-2", "7", "Program", "/bin/true")
+        Assert.IsTrue(program.Run(ProgramRun.Typing("SN-3", "user@example.com"), AddressOf program.Unlock))
+        Assert.AreEqual({"Active internet connection required"}, program.Messages)
     End Sub
 
     <Test>
