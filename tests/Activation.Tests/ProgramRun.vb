@@ -20,6 +20,13 @@ Friend Class ProgramRun
         Directory.CreateDirectory(Folder)
     End Sub
 
+    ''' <summary>A run whose folder holds a PreActivation.ini.</summary>
+    Public Shared Function WithPreActivationIni() As ProgramRun
+        Dim program As New ProgramRun()
+        program.WriteFile("PreActivation.ini", "SITE-1", "MID-2", "7", "Program", "/bin/true")
+        Return program
+    End Function
+
     Public Sub WriteFile(name As String, ParamArray lines() As String)
         File.WriteAllLines(Path.Combine(Folder, name), lines)
     End Sub

@@ -27,8 +27,7 @@ Public Class ServiceTests
 
     <Test>
     Public Sub UnlockSendsTheLicenceRequestShowsTheRefusalAndExits()
-        Dim program As New ProgramRun()
-        program.WriteFile("PreActivation.ini", "SITE-1", "MID-2", "7", "Program", "/bin/true")
+        Dim program = ProgramRun.WithPreActivationIni()
         Assert.IsTrue(program.Run(ProgramRun.Typing("SN-3", "user@example.com"), AddressOf program.Unlock))
         Assert.AreEqual({"AddWebLicense refused: ProgramID=7, SerialNumber=SN-3, SiteCode=SITE-1, MID=MID-2, Note=user@example.com." &
                          " Please contact SELLAZA support team at http://support.calmezo.example"}, program.Messages)

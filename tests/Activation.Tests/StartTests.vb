@@ -7,8 +7,7 @@ Public Class StartTests
 
     <Test>
     Public Sub PreActivationIniFillsSiteCodeAndMidAndIsDeleted()
-        Dim program As New ProgramRun()
-        program.WriteFile("PreActivation.ini", "SITE-1", "MID-2", "7", "Program", "/bin/true")
+        Dim program = ProgramRun.WithPreActivationIni()
         Dim siteCode As String = Nothing, mid As String = Nothing
         Assert.IsTrue(program.Run(Sub(form)
                                       siteCode = ProgramRun.Field(form, "SiteCodeTxt").Text
@@ -35,8 +34,7 @@ Public Class StartTests
 
     <Test>
     Public Sub UnlockIsEnabledOnlyOnceEveryFieldAndAnEmailAreThere()
-        Dim program As New ProgramRun()
-        program.WriteFile("PreActivation.ini", "SITE-1", "MID-2", "7", "Program", "/bin/true")
+        Dim program = ProgramRun.WithPreActivationIni()
         Dim enabled As New List(Of Boolean)
         Assert.IsTrue(program.Run(ProgramRun.Typing("SN-3", "user.example.com"),
                                   Sub(form)
@@ -52,16 +50,14 @@ Public Class StartTests
 
     <Test>
     Public Sub UnlockWithoutTheServiceAsksForAConnectionAndExits()
-        Dim program As New ProgramRun()
-        program.WriteFile("PreActivation.ini", "SITE-1", "MID-2", "7", "Program", "/bin/true")
+        Dim program = ProgramRun.WithPreActivationIni()
         Assert.IsTrue(program.Run(ProgramRun.Typing("SN-3", "user@example.com"), AddressOf program.Unlock))
         Assert.AreEqual({"Active internet connection required"}, program.Messages)
     End Sub
 
     <Test>
     Public Sub HelpButtonsShowTheirMessages()
-        Dim program As New ProgramRun()
-        program.WriteFile("PreActivation.ini", "SITE-1", "MID-2", "7", "Program", "/bin/true")
+        Dim program = ProgramRun.WithPreActivationIni()
         Assert.IsTrue(program.Run(Sub(form) CType(ProgramRun.Field(form, "SerialHelp"), Button).PerformClick(),
                                   Sub(form) CType(ProgramRun.Field(form, "EmailHelp"), Button).PerformClick(),
                                   Sub(form) form.Close()))
