@@ -1,6 +1,6 @@
 ' Stand-in for the activation web service, the maker's licence server, which can't be had here.
-' It listens on this machine at the address of the setting Activation_net_calmezo_activation_AcenService
-' (or the prefix given as its argument) and answers the SOAP 1.1 operations of AcenService. Being a
+' It listens on this machine at http://localhost:8080/, the address that the setting
+' Activation_net_calmezo_activation_AcenService names (or at the prefix given as its argument), and answers the SOAP 1.1 operations of AcenService. Being a
 ' licence server's stand-in, it always refuses: Status 1, no ActivationCode, and a Description made
 ' from the operation, the values sent and the user of the ServiceAuthHeader, if one came.
 Imports System.IO
@@ -23,7 +23,6 @@ Module Program
             Dim context = listener.GetContext()
             Dim answer As XElement
             Try
-                context.Response.StatusCode = 200
                 answer = Refusal(XDocument.Load(context.Request.InputStream))
             Catch ex As Exception
                 context.Response.StatusCode = 500
