@@ -1,8 +1,9 @@
 ' Stand-in for the activation web service, the maker's licence server, which can't be had here.
 ' It listens on this machine at http://localhost:8080/, the address that the setting
-' Activation_net_calmezo_activation_AcenService names (or at the prefix given as its argument), and answers the SOAP 1.1 operations of AcenService. Being a
-' licence server's stand-in, it always refuses: Status 1, no ActivationCode, and a Description made
-' from the operation, the values sent and the user of the ServiceAuthHeader, if one came.
+' Activation_net_calmezo_activation_AcenService names (or at the prefix given as its argument),
+' and answers the SOAP 1.1 operations of AcenService. Being a licence server's stand-in, it always
+' refuses: Status 1, no ActivationCode, and a Description made from the operation, the values sent
+' and the user of the ServiceAuthHeader, if one came.
 Imports System.IO
 Imports System.Net
 Imports System.Text
