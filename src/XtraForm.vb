@@ -68,7 +68,7 @@ Public Class XtraForm
                         Application.Exit()
                     End If
                 Catch
-                    If XtraMessageBox.Show(Me, Result.Description + " Please try again or contact SELLAZA Support Team.", "SELLAZA Activation Center", MessageBoxButtons.OK, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
+                    If XtraMessageBox.Show(Me, "Please try again or contact SELLAZA Support Team.", "SELLAZA Activation Center", MessageBoxButtons.OK, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
                         Application.Exit()
                     End If
                 End Try

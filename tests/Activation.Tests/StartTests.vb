@@ -55,6 +55,15 @@ Public Class StartTests
     End Sub
 
     <Test>
+    Public Sub RemoveWithoutTheServiceWarnsKeepsRemoveIniAndExits()
+        Dim program As New ProgramRun()
+        program.WriteFile("Remove.ini", "SN-9", "RC-8", "SITE-1", "7")
+        Assert.IsTrue(program.Run())
+        Assert.AreEqual({"Please try again or contact SELLAZA Support Team."}, program.Messages)
+        Assert.IsTrue(program.FileExists("Remove.ini"))
+    End Sub
+
+    <Test>
     Public Sub HelpButtonsShowTheirMessages()
         Dim program = ProgramRun.WithPreActivationIni()
         Assert.IsTrue(program.Run(Sub(form) CType(ProgramRun.Field(form, "SerialHelp"), Button).PerformClick(),
