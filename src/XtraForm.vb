@@ -53,7 +53,8 @@ Public Class XtraForm
 
         Try
             ' Expected line order: serial number, removal code, site code, program ID. Remove.ini
-            ' is deleted only after the service call returns and the message is confirmed.
+            ' is deleted only after the service accepts the removal (Status 0) and the message is
+            ' confirmed; a refusal gets the warning below and keeps it.
             If File.Exists("Remove.ini") = True Then
                 Dim RFile As StreamReader = My.Computer.FileSystem.OpenTextFileReader("Remove.ini", System.Text.Encoding.Default)
                 ALTETIA_SerialNumber = RFile.ReadLine()
@@ -63,6 +64,9 @@ Public Class XtraForm
                 RFile.Close()
                 Try
                     Result = Service.RemoveWebLicense(ProgramID.ToString(), ALTETIA_SerialNumber.ToString(), ALTETIA_RemovalCode.ToString())
+                    If Not Result.Status = 0 Then
+                        Throw New Exception(Result.Description)
+                    End If
                     If XtraMessageBox.Show(Me, Result.Description + " You are now able to install the software to another pc.", "SELLAZA Activation Center", MessageBoxButtons.OK, MessageBoxIcon.Information) = Windows.Forms.DialogResult.OK Then
                         File.Delete("Remove.ini")
                         Application.Exit()

@@ -5,16 +5,14 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Runs the program as its own Sub Main does, on a UI thread of its own, in a working folder made
-''' for the test. Every tick, a message box that has just opened has its text recorded and
-''' OnMessage called, and is confirmed on the next tick; with none open, the next step, if one is
-''' left, is done on the program's main form.
+''' for the test. Every tick, a message box that has just opened has its text recorded, and is
+''' confirmed on the next tick; with none open, the next step, if one is left, is done on the
+''' program's main form.
 ''' </summary>
 Friend Class ProgramRun
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Public ReadOnly Messages As New List(Of String)
     Public UnlockEnabledAfterPress As Boolean
-    Public OnMessage As Action = Sub()
-                                 End Sub
 
     Public Sub New()
         Directory.CreateDirectory(Folder)
@@ -54,7 +52,6 @@ Friend Class ProgramRun
                             Else
                                 shown = form
                                 Messages.Add(CStr(text.GetValue(form)))
-                                OnMessage()
                             End If
                             Return
                         Next

@@ -35,16 +35,12 @@ Public Class ServiceTests
     End Sub
 
     <Test>
-    Public Sub RemoveIniRemovesTheLicenceAndIsDeletedOnceConfirmed()
+    Public Sub RemoveIniRefusedByTheServiceWarnsAndIsKept()
         Dim program As New ProgramRun()
         program.WriteFile("Remove.ini", "SN-9", "RC-8", "SITE-1", "7")
-        Dim keptWhileShown As Boolean
-        program.OnMessage = Sub() keptWhileShown = program.FileExists("Remove.ini")
         Assert.IsTrue(program.Run())
-        Assert.AreEqual({"RemoveWebLicense refused: ProgramID=7, SerialNumber=SN-9, RemovalCode=RC-8." &
-                         " You are now able to install the software to another pc."}, program.Messages)
-        Assert.IsTrue(keptWhileShown)
-        Assert.IsFalse(program.FileExists("Remove.ini"))
+        Assert.AreEqual({"Please try again or contact SELLAZA Support Team."}, program.Messages)
+        Assert.IsTrue(program.FileExists("Remove.ini"))
     End Sub
 
     ReadOnly Operations As String() = {"AddWebLicense", "RemoveWebLicense", "ReactivateWebLicense", "TransferWebLicense",
