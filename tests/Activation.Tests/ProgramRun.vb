@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Threading
 Imports System.Windows.Forms
+Imports NUnit.Framework
 
 ''' <summary>
 ''' Runs the program as its own Sub Main does, on a UI thread of its own, in a working folder made
@@ -24,6 +25,18 @@ Friend Class ProgramRun
         program.WriteFile("PreActivation.ini", "SITE-1", "MID-2", "7", "Program", "/bin/true")
         Return program
     End Function
+
+    ''' <summary>
+    ''' Runs with a Remove.ini whose removal fails, and checks that the program warns, ends by itself
+    ''' and keeps Remove.ini.
+    ''' </summary>
+    Public Shared Sub RemoveIniWarnsAndIsKept()
+        Dim program As New ProgramRun()
+        program.WriteFile("Remove.ini", "SN-9", "RC-8", "SITE-1", "7")
+        Assert.IsTrue(program.Run())
+        Assert.AreEqual({"Please try again or contact SELLAZA Support Team."}, program.Messages)
+        Assert.IsTrue(program.FileExists("Remove.ini"))
+    End Sub
 
     Public Sub WriteFile(name As String, ParamArray lines() As String)
         File.WriteAllLines(Path.Combine(Folder, name), lines)

@@ -36,11 +36,7 @@ Public Class ServiceTests
 
     <Test>
     Public Sub RemoveIniRefusedByTheServiceWarnsAndIsKept()
-        Dim program As New ProgramRun()
-        program.WriteFile("Remove.ini", "SN-9", "RC-8", "SITE-1", "7")
-        Assert.IsTrue(program.Run())
-        Assert.AreEqual({"Please try again or contact SELLAZA Support Team."}, program.Messages)
-        Assert.IsTrue(program.FileExists("Remove.ini"))
+        ProgramRun.RemoveIniWarnsAndIsKept()
     End Sub
 
     ReadOnly Operations As String() = {"AddWebLicense", "RemoveWebLicense", "ReactivateWebLicense", "TransferWebLicense",

@@ -56,11 +56,7 @@ Public Class StartTests
 
     <Test>
     Public Sub RemoveWithoutTheServiceWarnsKeepsRemoveIniAndExits()
-        Dim program As New ProgramRun()
-        program.WriteFile("Remove.ini", "SN-9", "RC-8", "SITE-1", "7")
-        Assert.IsTrue(program.Run())
-        Assert.AreEqual({"Please try again or contact SELLAZA Support Team."}, program.Messages)
-        Assert.IsTrue(program.FileExists("Remove.ini"))
+        ProgramRun.RemoveIniWarnsAndIsKept()
     End Sub
 
     <Test>
