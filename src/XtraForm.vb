@@ -18,7 +18,7 @@ Public Class XtraForm
     ''' Set to 1 on the first Unlock click; from then on Timer_Tick keeps the button disabled, so
     ''' each run makes at most one AddWebLicense call.
     ''' </summary>
-    Dim GetPressed As Byte = 0
+    Dim UnlockPressed As Byte = 0
 
     Private Sub XtraForm_Load(sender As Object, e As EventArgs) Handles Me.Load
 
@@ -108,7 +108,7 @@ Public Class XtraForm
     Private Sub UnlockButton_Click(sender As Object, e As EventArgs) Handles UnlockButton.Click
 
         Try
-            GetPressed = 1
+            UnlockPressed = 1
         Catch
         End Try
 
@@ -121,7 +121,7 @@ Public Class XtraForm
         Try
             ' Any failure of the web call is reported as a connection problem, and the application
             ' exits.
-            Result = Service.AddWebLicense(ProgramID, SerialNumberTxt.Text, SiteCodeTxt.Text, MIDTxt.Text, Note.ToString())
+            Result = Service.AddWebLicense(ProgramID, SerialNumberTxt.Text, SiteCodeTxt.Text, MIDTxt.Text, Note)
         Catch
             If XtraMessageBox.Show(Me, "Active internet connection required", "SELLAZA Activation Center", MessageBoxButtons.OK, MessageBoxIcon.Information) = Windows.Forms.DialogResult.OK Then
                 Application.Exit()
@@ -200,7 +200,7 @@ Public Class XtraForm
         Try
             If Emailtxt.Text.Contains("@") And Emailtxt.Text.Contains(".") And Not Emailtxt.Text.Contains(" ") Then
                 If Not SiteCodeTxt.Text = String.Empty And Not MIDTxt.Text = String.Empty And Not SerialNumberTxt.Text = String.Empty And Not Emailtxt.Text = String.Empty Then
-                    If GetPressed = 0 Then
+                    If UnlockPressed = 0 Then
                         UnlockButton.Enabled = True
                     Else
                         UnlockButton.Enabled = False
